@@ -23,7 +23,10 @@ Public Class Form_SpezDaten
 
     Private Sub Btn_Fertig_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Fertig.Click
         ' This hides the shared instance, not Me. The form stays alive, so entered values remain
-        ' for a later Show.
+        ' for a later Show. Setting DialogResult closes both modal dialogs, which enables the
+        ' windows their ShowDialog disabled again.
+        myForm_SpezDaten.DialogResult = DialogResult.OK
+        myFormAllgemeine_Daten.DialogResult = DialogResult.OK
         myForm_SpezDaten.Hide()
         ' A True value tells the caller to create the rating.
         ratingErstellen = True
@@ -32,11 +35,14 @@ Public Class Form_SpezDaten
     Private Sub Btn_Zurueck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Zurueck.Click
         ' The page is hidden, not closed, so the values survive going back and returning.
         ' ratingErstellen is left unchanged.
+        myForm_SpezDaten.DialogResult = DialogResult.Retry
         myForm_SpezDaten.Hide()
         myFormAllgemeine_Daten.Show()
     End Sub
 
     Private Sub Btn_Abbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Abbrechen.Click
+        myForm_SpezDaten.DialogResult = DialogResult.Cancel
+        myFormAllgemeine_Daten.DialogResult = DialogResult.Cancel
         myForm_SpezDaten.Hide()
         ' This is set to False so a flag left True from an earlier Fertig does not produce a
         ' rating after cancelling.

@@ -23,6 +23,7 @@ Public Class Form_Allgemeine_Daten
     Private Sub Btn_Abbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Abbrechen.Click
         ' Set before hiding, so the cancel is recorded by the time control returns to the caller.
         ratingErstellen = False
+        myFormAllgemeine_Daten.DialogResult = DialogResult.Cancel
         myFormAllgemeine_Daten.Hide()
     End Sub
 
@@ -122,6 +123,7 @@ Public Class Form_Allgemeine_Daten
     ''' Fertig and Weiter share one position, so the swap restores Weiter for the next opening.
     ''' </summary>
     Private Sub Btn_Fertig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Fertig.Click
+        myFormAllgemeine_Daten.DialogResult = DialogResult.OK
         myFormAllgemeine_Daten.Hide()
         myFormAllgemeine_Daten.Btn_Fertig.Visible = False
         myFormAllgemeine_Daten.Btn_Weiter.Visible = True

@@ -104,6 +104,9 @@ Public Class LorraLia
     Private Sub Item_Neu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Neu.Click
         'Hier das neue Rating und die Startdaten laden
 
+        ' Mono's DomainUpDown keeps its selected index through Items.Clear, so the selection is
+        ' dropped here, while it still points at an existing variant.
+        Domain_Bezeichnungen.SelectedIndex = -1
         'Variable ob ein Rating erstellt wird
         ratingErstellen = False
         ' Resets the count to 1. The count is the upper bound for every loop over getVariante.
@@ -701,6 +704,7 @@ Public Class LorraLia
                 Item_Oeffnen_Click(sender, e)
             Case "speichern"
             Case "rahmendaten"
+                Item_Rahmendaten_Click(sender, e)
         End Select
     End Sub
 
