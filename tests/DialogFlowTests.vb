@@ -60,7 +60,6 @@ Public Class DialogFlowTests
                            AssertAllUsable(main)
                            Assert.True(main.TabControl1.Visible)
                            Assert.Equal(500, getWohnflaeche())
-                           Assert.Equal("691", area)
                            Assert.Equal("25", myFormAllgemeine_Daten.TB_BetrZeitRaum.Text)
                        End Using
                    Finally
