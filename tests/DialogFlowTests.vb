@@ -32,8 +32,7 @@ Public Class DialogFlowTests
                        ' A second rating in the same window replaces the first.
                        Ui.NewRating(main, Sub()
                                               myForm_SpezDaten.TB_Name_1.Text = "Eins"
-                                              myForm_SpezDaten.TB_Name_2.Text = "Zwei"
-                                              Ui.Raise(myForm_SpezDaten.TB_Name_2, "OnLeave", EventArgs.Empty)
+                                              Ui.NameVariant(myForm_SpezDaten.TB_Name_2, "Zwei")
                                           End Sub)
                        AssertAllUsable(main)
                        Assert.Equal({"Eins", "Zwei"}, main.Domain_Bezeichnungen.Items.Cast(Of String)())
@@ -97,10 +96,7 @@ Public Class DialogFlowTests
                    Dim area As String = myFormAllgemeine_Daten.TB_WohnFl.Text
                    Try
                        Using main = Ui.ShowMain()
-                           Ui.NewRating(main, Sub()
-                                                  myForm_SpezDaten.TB_Name_2.Text = "Zwei"
-                                                  Ui.Raise(myForm_SpezDaten.TB_Name_2, "OnLeave", EventArgs.Empty)
-                                              End Sub)
+                           Ui.NewRating(main, Sub() Ui.NameVariant(myForm_SpezDaten.TB_Name_2, "Zwei"))
                            Dim before As String = Ui.Cell(main.Chart_Tool2_1, 2, 1)
                            Dim weiterShown As Boolean = True
 

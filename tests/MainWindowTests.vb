@@ -3,16 +3,8 @@
 ''' </summary>
 Public Class MainWindowTests
 
-    ''' <summary>
-    ''' Names variant 2 "Zwei" in the variant dialog and leaves the box, as the user does.
-    ''' </summary>
-    Private Shared Sub NameVariant(ByVal box As TextBox, ByVal name As String)
-        box.Text = name
-        Ui.Raise(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
     Private Shared Function TwoVariants(ByVal main As Global.LorraLia.LorraLia) As Global.LorraLia.LorraLia
-        Ui.NewRating(main, Sub() NameVariant(myForm_SpezDaten.TB_Name_2, "Zwei"))
+        Ui.NewRating(main, Sub() Ui.NameVariant(myForm_SpezDaten.TB_Name_2, "Zwei"))
         Return main
     End Function
 
@@ -36,16 +28,16 @@ Public Class MainWindowTests
                        Dim seen As New List(Of Object)
                        Ui.NewRating(main, Sub()
                                               Dim form As Form_SpezDaten = myForm_SpezDaten
-                                              NameVariant(form.TB_Name_2, "Zwei")
+                                              Ui.NameVariant(form.TB_Name_2, "Zwei")
                                               seen.AddRange({form.TB_EkZins_2.Enabled, form.GB_SanSpezDaten_3.Visible, getAnzahlVarianten()})
-                                              NameVariant(form.TB_Name_2, "")
+                                              Ui.NameVariant(form.TB_Name_2, "")
                                               seen.AddRange({form.TB_EkZins_2.Enabled, form.GB_SanSpezDaten_3.Visible, getAnzahlVarianten()})
-                                              NameVariant(form.TB_Name_2, "Zwei")
-                                              NameVariant(form.TB_Name_3, "Drei")
+                                              Ui.NameVariant(form.TB_Name_2, "Zwei")
+                                              Ui.NameVariant(form.TB_Name_3, "Drei")
                                               seen.AddRange({form.TB_EkZins_3.Enabled, form.GB_SanSpezDaten_4.Visible, getAnzahlVarianten()})
-                                              NameVariant(form.TB_Name_4, "Vier")
+                                              Ui.NameVariant(form.TB_Name_4, "Vier")
                                               seen.AddRange({form.TB_EkZins_4.Enabled, getAnzahlVarianten()})
-                                              NameVariant(form.TB_Name_4, "")
+                                              Ui.NameVariant(form.TB_Name_4, "")
                                               seen.AddRange({form.TB_EkZins_4.Enabled, getAnzahlVarianten()})
                                           End Sub)
 

@@ -148,6 +148,14 @@ Friend NotInheritable Class Ui
     End Sub
 
     ''' <summary>
+    ''' Types a variant's name into its box in the variant dialog and leaves it, as the user does.
+    ''' </summary>
+    Shared Sub NameVariant(ByVal box As TextBox, ByVal name As String)
+        box.Text = name
+        Raise(box, "OnLeave", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
     ''' Creates a rating with the dialogs' values as they stand: Neu, Weiter, then Fertig once
     ''' setup has filled the variant dialog.
     ''' </summary>
