@@ -349,22 +349,25 @@ Public Class Form_SpezDaten
             ' focus.
             TB_EnergEinsp_2.Select()
 
-            ' Each variant column adds 212 to the width of both the form and the outer group box.
-            ' For example, 448 grows to 660 when the third column is shown.
-            myForm_SpezDaten.Size = New System.Drawing.Size(660, 552)
-            GB_SanSpezDaten.Size = New System.Drawing.Size(636, 432)
-            ' Group 3 starts disabled and hidden in the designer. It is revealed here so a third
-            ' name can be entered.
-            GB_SanSpezDaten_3.Enabled = True
-            GB_SanSpezDaten_3.Visible = True
-            ' The buttons shift right by 220 per extra column, keeping them at the right edge. For
-            ' example, Fertig at 510 with width 104 ends at 614, inside 660.
-            Btn_Zurueck.Location = New System.Drawing.Point(270, 464)
-            Btn_Abbrechen.Location = New System.Drawing.Point(390, 464)
-            Btn_Fertig.Location = New System.Drawing.Point(510, 464)
+            ' Once variant 3 or 4 is named, group 3 is shown already, and the wider layout and the
+            ' count stay.
+            If LorraLia.getAnzahlVarianten() <= 2 Then
+                ' Each variant column adds 212 to the width of both the form and the outer group
+                ' box. For example, 448 grows to 660 when the third column is shown.
+                myForm_SpezDaten.Size = New System.Drawing.Size(660, 552)
+                GB_SanSpezDaten.Size = New System.Drawing.Size(636, 432)
+                ' Group 3 starts disabled and hidden in the designer. It is revealed here so a
+                ' third name can be entered.
+                GB_SanSpezDaten_3.Enabled = True
+                GB_SanSpezDaten_3.Visible = True
+                ' The buttons shift right by 220 per extra column, keeping them at the right edge.
+                ' For example, Fertig at 510 with width 104 ends at 614, inside 660.
+                Btn_Zurueck.Location = New System.Drawing.Point(270, 464)
+                Btn_Abbrechen.Location = New System.Drawing.Point(390, 464)
+                Btn_Fertig.Location = New System.Drawing.Point(510, 464)
 
-            ' The variant count is set from this name alone, whatever names 3 and 4 contain.
-            LorraLia.setAnzahlVarianten(2)
+                LorraLia.setAnzahlVarianten(2)
+            End If
         Else
             ' Disabled boxes cannot take focus, so their Validating handlers do not run while the
             ' variant is off.
@@ -422,7 +425,8 @@ Public Class Form_SpezDaten
             Btn_Abbrechen.Location = New System.Drawing.Point(610, 464)
             Btn_Fertig.Location = New System.Drawing.Point(730, 464)
 
-            setAnzahlVarianten(3)
+            ' Once variant 4 is named, the count stays 4.
+            If getAnzahlVarianten() <= 3 Then setAnzahlVarianten(3)
         Else
             TB_EnergEinsp_3.Enabled = False
             TB_GesKosten_3.Enabled = False

@@ -81,6 +81,8 @@ Public Class LorraLia
                 index = i
             End If
         Next
+        ' Text that names no variant, as while typing, leaves the boxes as they are.
+        If index = 0 Then Exit Sub
         TB_EnergEinsp.Text = getVariante(index).getEnergieEinsparung.ToString
         TB_GesKosten.Text = getVariante(index).getGesamtKosten.ToString
         TB_SowiKosten.Text = getVariante(index).getSowiesoKosten.ToString
@@ -104,12 +106,11 @@ Public Class LorraLia
     Private Sub Item_Neu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Neu.Click
         'Hier das neue Rating und die Startdaten laden
 
-        ' Mono's DomainUpDown keeps its selected index through Items.Clear, so the selection is
-        ' dropped here, while it still points at an existing variant.
-        Domain_Bezeichnungen.SelectedIndex = -1
         'Variable ob ein Rating erstellt wird
         ratingErstellen = False
-        ' Resets the count to 1. The count is the upper bound for every loop over getVariante.
+        ' Resets the count to 1. The count is the upper bound for every loop over getVariante. The
+        ' shown rating's count is kept for the case that no new rating is created.
+        Dim bisherigeAnzahl As Integer = getAnzahlVarianten()
         setAnzahlVarianten(1)
         ' A fresh input form drops earlier variant entries. The general data form is never
         ' recreated, so its values carry over to the next rating.
@@ -131,6 +132,9 @@ Public Class LorraLia
             variante4 = New Variante(myForm_SpezDaten.TB_Name_4.Text, CDbl(myForm_SpezDaten.TB_EnergEinsp_4.Text), CDbl(myForm_SpezDaten.TB_GesKosten_4.Text), CDbl(myForm_SpezDaten.TB_SowiKosten_4.Text), CDbl(myForm_SpezDaten.TB_NeueMiete_4.Text), CDbl(myForm_SpezDaten.TB_InstKosten_4.Text), CDbl(myForm_SpezDaten.TB_RestNtgsDauer_4.Text), CDbl(myForm_SpezDaten.TB_erwLeerstand_4.Text) / 100, CDbl(myForm_SpezDaten.TB_EkZins_4.Text) / 100, CDbl(myForm_SpezDaten.TB_NachtrHerstKo_4.Text), CDbl(myForm_SpezDaten.TB_MieteNachSan_4.Text))
 
 
+            ' Mono's DomainUpDown keeps its selected index through Items.Clear, so the selection is
+            ' dropped here, while it still points at an existing item. A cancelled Neu keeps it.
+            Domain_Bezeichnungen.SelectedIndex = -1
             'erst jetzt werden die TB's gefühlt wenn schon Werte vorhanden sind.
             textBoxen_fuellen()
             chartControl()
@@ -139,6 +143,8 @@ Public Class LorraLia
             TabControl1.Visible = True
             TabControl1.SelectedIndex = 0
             GB_SanSpezDaten.Visible = True
+        Else
+            setAnzahlVarianten(bisherigeAnzahl)
         End If
 
     End Sub
@@ -578,9 +584,11 @@ Public Class LorraLia
 
     ''' <summary>
     ''' Used after the general data change, so it must follow setRahmendaten and
-    ''' setBerechneteRahmendaten. It recalculates all four variants whatever the count.
+    ''' setBerechneteRahmendaten. It recalculates all four variants whatever the count, once a
+    ''' rating is shown; before the first rating there is nothing to recalculate.
     ''' </summary>
     Private Sub alleNeuBerechnen()
+        If TabControl1.Visible = False Then Exit Sub
         variante1.neueAuswertung()
         variante2.neueAuswertung()
         variante3.neueAuswertung()
@@ -720,6 +728,9 @@ Public Class LorraLia
         myFormAllgemeine_Daten.Btn_Fertig.Visible = True
 
         myFormAllgemeine_Daten.ShowDialog()
+        ' Fertig swaps the buttons back itself; Abbrechen does not, and the next Neu needs Weiter.
+        myFormAllgemeine_Daten.Btn_Fertig.Visible = False
+        myFormAllgemeine_Daten.Btn_Weiter.Visible = True
         setRahmendaten()
         setBerechneteRahmendaten()
         alleNeuBerechnen()
@@ -763,10 +774,11 @@ Public Class LorraLia
 
     ''' <summary>
     ''' Tab index selects the tool. Tool 2 needs the taller box to fit its third label, and the
-    ''' other tools hide that label.
+    ''' other tools hide that label. Selector text that names no variant, as while typing, leaves
+    ''' the box as it is.
     ''' </summary>
     Private Sub GB_AuswertungUpdaten()
-        If TabControl1.Visible = True Then
+        If TabControl1.Visible = True And Domain_Bezeichnungen.Items.Contains(Domain_Bezeichnungen.Text) Then
             Select Case (TabControl1.SelectedIndex)
                 Case 0
                     GB_Auswertung.Text = "Auswertung - Tool 1"

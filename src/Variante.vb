@@ -95,7 +95,7 @@ Public Structure Variante
                " - Sowiesokosten: " & sowiesoKosten & Chr(13) & " - Energiebedingte Mehrkosten pro qm: " & energiebedingte_Mehrkosten_pro2 & Chr(13) & _
                " - Gesamtkosten pro qm: " & gesamtKosten_pro_m2 & Chr(13) & " - Energiebedingte Mehrkosten: " & energiebedingte_Mehrkosten & Chr(13) & _
                " - energetischer Status: " & energetischer_Status & Chr(13) & " - TOOL II - " & Chr(13) & _
-               " - Neue Miete pro q2 Neuvermietung: " & neue_Miete_pro_qm_Neuvermietung & Chr(13) & " - TOOL II - " & Chr(13) & " - Instandhaltungskosten: " & _
+               " - Neue Miete pro q2 Neuvermietung: " & neue_Miete_pro_qm_Neuvermietung & Chr(13) & " - TOOL III - " & Chr(13) & " - Instandhaltungskosten: " & _
                instandHaltungsKosten & Chr(13) & _
                " - Restnutzungsdauer: " & restnutzungsDauer & Chr(13) & " - erwarteter Leerstand: " & erwarteter_Leerstand & Chr(13) & " - Miete nach Sanierung: " & _
                miete_nach_Sanierung & Chr(13) & _

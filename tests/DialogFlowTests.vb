@@ -84,8 +84,17 @@ Public Class DialogFlowTests
                        Assert.False(main.TabControl1.Visible)
                        AssertAllUsable(main)
 
-                       Ui.NewRating(main)
+                       Ui.NewRating(main, Sub() Ui.NameVariant(myForm_SpezDaten.TB_Name_2, "Zwei"))
                        Assert.True(main.TabControl1.Visible)
+
+                       ' A cancelled Neu keeps the shown rating's variants.
+                       Assert.Equal(3, Ui.Drive(AddressOf main.Neu.PerformClick,
+                                                Ui.Click(Function() myFormAllgemeine_Daten.Btn_Weiter),
+                                                Ui.Once(Function() myForm_SpezDaten, Sub() Ui.NameVariant(myForm_SpezDaten.TB_Name_3, "Drei")),
+                                                Ui.Click(Function() myForm_SpezDaten.Btn_Abbrechen)))
+                       Assert.Equal(2, getAnzahlVarianten())
+                       main.Domain_Bezeichnungen.SelectedIndex = 1
+                       Assert.Equal("217,5", main.TB_EnergEinsp.Text)
                    End Using
                End Sub)
     End Sub
@@ -96,6 +105,11 @@ Public Class DialogFlowTests
                    Dim area As String = myFormAllgemeine_Daten.TB_WohnFl.Text
                    Try
                        Using main = Ui.ShowMain()
+                           ' Before any rating, as at the start, there are no variants to recompute.
+                           variante1 = Nothing
+                           Assert.Equal(1, Ui.Drive(AddressOf main.Item_Rahmendaten.PerformClick,
+                               Ui.Click(Function() myFormAllgemeine_Daten.Btn_Fertig)))
+
                            Ui.NewRating(main, Sub() Ui.NameVariant(myForm_SpezDaten.TB_Name_2, "Zwei"))
                            Dim before As String = Ui.Cell(main.Chart_Tool2_1, 2, 1)
                            Dim weiterShown As Boolean = True
@@ -123,7 +137,9 @@ Public Class DialogFlowTests
                            Assert.NotEqual(once, Ui.Cell(main.Chart_Tool2_1, 2, 1))
                            Assert.Equal(CStr(variante2.getTool_II().getAuswertungEinzelnd(1)), Ui.Cell(main.Chart_Tool2_1, 2, 1))
 
-                           ' The next Neu offers Weiter again.
+                           ' After Abbrechen too, the next Neu offers Weiter again.
+                           Assert.Equal(1, Ui.Drive(AddressOf main.Item_Rahmendaten.PerformClick,
+                               Ui.Click(Function() myFormAllgemeine_Daten.Btn_Abbrechen)))
                            Ui.Drive(AddressOf main.Neu.PerformClick,
                                     Ui.Once(Function() myFormAllgemeine_Daten, Sub() weiterShown = myFormAllgemeine_Daten.Btn_Weiter.Visible AndAlso Not myFormAllgemeine_Daten.Btn_Fertig.Visible),
                                     Ui.Click(Function() myFormAllgemeine_Daten.Btn_Abbrechen))

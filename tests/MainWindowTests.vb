@@ -37,11 +37,17 @@ Public Class MainWindowTests
                                               seen.AddRange({form.TB_EkZins_3.Enabled, form.GB_SanSpezDaten_4.Visible, getAnzahlVarianten()})
                                               Ui.NameVariant(form.TB_Name_4, "Vier")
                                               seen.AddRange({form.TB_EkZins_4.Enabled, getAnzahlVarianten()})
+                                              ' Leaving an earlier name box again keeps the later variants and the width.
+                                              Ui.NameVariant(form.TB_Name_3, "Drei")
+                                              Ui.NameVariant(form.TB_Name_2, "Zwei")
+                                              seen.AddRange({getAnzahlVarianten(), form.Width})
                                               Ui.NameVariant(form.TB_Name_4, "")
                                               seen.AddRange({form.TB_EkZins_4.Enabled, getAnzahlVarianten()})
+                                              Ui.NameVariant(form.TB_Name_2, "Zwei")
+                                              seen.AddRange({getAnzahlVarianten(), form.Width})
                                           End Sub)
 
-                       Assert.Equal(New Object() {True, True, 2, False, False, 1, True, True, 3, True, 4, False, 3}, seen)
+                       Assert.Equal(New Object() {True, True, 2, False, False, 1, True, True, 3, True, 4, 4, 872, False, 3, 3, 872}, seen)
                        Assert.Equal(3, getAnzahlVarianten())
                        Assert.Equal({"Variante EINS", "Zwei", "Drei"}, main.Domain_Bezeichnungen.Items.Cast(Of String)())
                        Assert.Equal(3, main.Chart_Tool3_1.RowCount)
@@ -89,6 +95,14 @@ Public Class MainWindowTests
                        main.Domain_Bezeichnungen.SelectedIndex = 0
                        Assert.Equal("63,9", main.TB_EnergEinsp.Text)
                        Assert.Equal("annu. Gewinn: " & variante1.getTool_I().getAuswertungEinzelnd(2), main.LB_Auswertung2.Text)
+
+                       ' Typed text that names no variant leaves the boxes, and a tab change works.
+                       Ui.Raise(main.Domain_Bezeichnungen.Controls.OfType(Of TextBox)().First(), "OnKeyPress", New KeyPressEventArgs("X"c))
+                       main.Domain_Bezeichnungen.UpButton()
+                       Assert.Equal("X", main.Domain_Bezeichnungen.Text)
+                       main.TabControl1.SelectedIndex = 3
+                       Assert.Equal("63,9", main.TB_EnergEinsp.Text)
+                       Assert.Equal("Tool 3 - Capital-Asset-Value", main.StatusBar1.Text)
                    End Using
                End Sub)
     End Sub
