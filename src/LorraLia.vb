@@ -114,6 +114,7 @@ Public Class LorraLia
         setAnzahlVarianten(1)
         ' A fresh input form drops earlier variant entries. The general data form is never
         ' recreated, so its values carry over to the next rating.
+        myForm_SpezDaten.Dispose()
         myForm_SpezDaten = New Form_SpezDaten
         'Rahmendaten einlesen
         myFormAllgemeine_Daten.ShowDialog()
