@@ -91,31 +91,31 @@ Public Structure Tool_I
     ''' </summary>
     Public Overrides Function ToString() As String
         Return _
-            " - Betrachtungszeitraum: " & getBetrachtungszeitraum() & Chr(13) & _
-            " - Energiepreis Heute: " & getEnergiepreisHeute() & Chr(13) & _
-            " - Inflation: " & getInflationNominal() & Chr(13) & _
-            " - Teurung Energie Nominal: " & getTeuerungEnergieNominal() & Chr(13) & _
-            " - KalkulationsZins Nominal: " & getKalkulationszinsNominal() & Chr(13) & _
-            " - Referenzverbrauch: " & getReferenzverbrauch() & Chr(13) & _
-            " - Wohnfläche: " & getWohnflaeche() & Chr(13) & _
-            " - Teurung Energie Real: " & getTeurungEnergie_Real() & Chr(13) & _
-            " - Kalkulationszins Real: " & getKalkulationsZins_Real() & Chr(13) & _
-            " - Annuitätenfaktor Real: " & getAnnuitaetenFaktor_Real() & Chr(13) & _
-            " - Umrechnungsfaktor: " & getUmrechnungsFaktor() & Chr(13) & _
-            " - CO2 Faktor: " & getCO2Faktor() & Chr(13) & _
-            " - Realzins bei realen Energiepr.: " & getRealZinsBeiRealenEnergiepreissteigerungen() & Chr(13) & _
-            " - Barwert der Einsparung: " & getBarWertDerEinsparung() & Chr(13) & _
-            " - AUSWERTUNG" & Chr(13) & _
-            " - Energiekostenersparnis pro Jahr: " & energiekostenErsparnis_pro_Jahr & Chr(13) & _
-            " - Einsparung EUR pro qm: " & einsparung_pro_qm & Chr(13) & _
-            " - Einsparung kg CO2 pro qm: " & einsparung_kg_CO2_pro_qm & Chr(13) & _
-            " - Mehrkosten annuitätisch EUR: " & mehrkosten_annuitaetisch & Chr(13) & _
-            " - Energieeinsparung kWh/a: " & energieEinsparung_pro_Jahr & Chr(13) & _
-            " - Kosten der eingesparten kWh Cent/kWh: " & kosten_eingesparte_kWh_Cent_pro_kWh & Chr(13) & _
-            " - Barwert Energiekosteneinsparung: " & barwert_Energiekosteneinsparung & Chr(13) & _
-            " - Kapitalwert: " & kapitalwert & Chr(13) & _
-            " - mittlerer zukünftiger Energiepreis: " & mittlerer_zukuenftiger_Energiepreis & Chr(13) & _
-            " - Annuitätischer Gewinn: " & annuitaetischer_Gewinn & Chr(13)
+            " - Betrachtungszeitraum: " & getBetrachtungszeitraum() & vbCr & _
+            " - Energiepreis Heute: " & getEnergiepreisHeute() & vbCr & _
+            " - Inflation: " & getInflationNominal() & vbCr & _
+            " - Teurung Energie Nominal: " & getTeuerungEnergieNominal() & vbCr & _
+            " - KalkulationsZins Nominal: " & getKalkulationszinsNominal() & vbCr & _
+            " - Referenzverbrauch: " & getReferenzverbrauch() & vbCr & _
+            " - Wohnfläche: " & getWohnflaeche() & vbCr & _
+            " - Teurung Energie Real: " & getTeurungEnergie_Real() & vbCr & _
+            " - Kalkulationszins Real: " & getKalkulationsZins_Real() & vbCr & _
+            " - Annuitätenfaktor Real: " & getAnnuitaetenFaktor_Real() & vbCr & _
+            " - Umrechnungsfaktor: " & getUmrechnungsFaktor() & vbCr & _
+            " - CO2 Faktor: " & getCO2Faktor() & vbCr & _
+            " - Realzins bei realen Energiepr.: " & getRealZinsBeiRealenEnergiepreissteigerungen() & vbCr & _
+            " - Barwert der Einsparung: " & getBarWertDerEinsparung() & vbCr & _
+            " - AUSWERTUNG" & vbCr & _
+            " - Energiekostenersparnis pro Jahr: " & energiekostenErsparnis_pro_Jahr & vbCr & _
+            " - Einsparung EUR pro qm: " & einsparung_pro_qm & vbCr & _
+            " - Einsparung kg CO2 pro qm: " & einsparung_kg_CO2_pro_qm & vbCr & _
+            " - Mehrkosten annuitätisch EUR: " & mehrkosten_annuitaetisch & vbCr & _
+            " - Energieeinsparung kWh/a: " & energieEinsparung_pro_Jahr & vbCr & _
+            " - Kosten der eingesparten kWh Cent/kWh: " & kosten_eingesparte_kWh_Cent_pro_kWh & vbCr & _
+            " - Barwert Energiekosteneinsparung: " & barwert_Energiekosteneinsparung & vbCr & _
+            " - Kapitalwert: " & kapitalwert & vbCr & _
+            " - mittlerer zukünftiger Energiepreis: " & mittlerer_zukuenftiger_Energiepreis & vbCr & _
+            " - Annuitätischer Gewinn: " & annuitaetischer_Gewinn & vbCr
 
 
     End Function

@@ -91,15 +91,15 @@ Public Structure Variante
 
     Public Overrides Function ToString() As String
         ' Entries are separated by a carriage return only, with no line feed.
-        Return (" - Bezeichnung: " & getBezeichnung() & Chr(13) & " - Energieeinsparung: " & energieEinsparung & Chr(13) & " - Gesamtkosten: " & gesamtKosten & Chr(13) & _
-               " - Sowiesokosten: " & sowiesoKosten & Chr(13) & " - Energiebedingte Mehrkosten pro qm: " & energiebedingte_Mehrkosten_pro2 & Chr(13) & _
-               " - Gesamtkosten pro qm: " & gesamtKosten_pro_m2 & Chr(13) & " - Energiebedingte Mehrkosten: " & energiebedingte_Mehrkosten & Chr(13) & _
-               " - energetischer Status: " & energetischer_Status & Chr(13) & " - TOOL II - " & Chr(13) & _
-               " - Neue Miete pro q2 Neuvermietung: " & neue_Miete_pro_qm_Neuvermietung & Chr(13) & " - TOOL III - " & Chr(13) & " - Instandhaltungskosten: " & _
-               instandHaltungsKosten & Chr(13) & _
-               " - Restnutzungsdauer: " & restnutzungsDauer & Chr(13) & " - erwarteter Leerstand: " & erwarteter_Leerstand & Chr(13) & " - Miete nach Sanierung: " & _
-               miete_nach_Sanierung & Chr(13) & _
-               " - nachträgliche Herstellungskosten: " & nachtraegliche_Herstellungskosten & Chr(13) & " - Eigenkapitalzins: " & ek_Zins & Chr(13))
+        Return (" - Bezeichnung: " & getBezeichnung() & vbCr & " - Energieeinsparung: " & energieEinsparung & vbCr & " - Gesamtkosten: " & gesamtKosten & vbCr & _
+               " - Sowiesokosten: " & sowiesoKosten & vbCr & " - Energiebedingte Mehrkosten pro qm: " & energiebedingte_Mehrkosten_pro2 & vbCr & _
+               " - Gesamtkosten pro qm: " & gesamtKosten_pro_m2 & vbCr & " - Energiebedingte Mehrkosten: " & energiebedingte_Mehrkosten & vbCr & _
+               " - energetischer Status: " & energetischer_Status & vbCr & " - TOOL II - " & vbCr & _
+               " - Neue Miete pro q2 Neuvermietung: " & neue_Miete_pro_qm_Neuvermietung & vbCr & " - TOOL III - " & vbCr & " - Instandhaltungskosten: " & _
+               instandHaltungsKosten & vbCr & _
+               " - Restnutzungsdauer: " & restnutzungsDauer & vbCr & " - erwarteter Leerstand: " & erwarteter_Leerstand & vbCr & " - Miete nach Sanierung: " & _
+               miete_nach_Sanierung & vbCr & _
+               " - nachträgliche Herstellungskosten: " & nachtraegliche_Herstellungskosten & vbCr & " - Eigenkapitalzins: " & ek_Zins & vbCr)
     End Function
 
     Public Function getBezeichnung() As String
