@@ -341,7 +341,7 @@ Public Class LorraLia
             ' The payment is passed negative so PV returns a positive value. With the default
             ' end-of-period timing, a rate of 0.0089 and 20 years give about 18.25 times the
             ' payment.
-            .BarWertDerEinsparung = Financial.PV(myBerechneteRahmendaten.RealZinsBeiRealenEnergiepreissteigerungen, myRahmendaten.Betrachtungszeitraum, -myRahmendaten.EnergiepreisHeute * 100, , )
+            .BarWertDerEinsparung = PV(myBerechneteRahmendaten.RealZinsBeiRealenEnergiepreissteigerungen, myRahmendaten.Betrachtungszeitraum, -myRahmendaten.EnergiepreisHeute * 100)
             ' Example: a comparison rent of 8.00 per m² gives a limit of 12.00 per m².
             .MieteWuchergrenzeM2 = myRahmendaten.Vergleichmiete * 1.5
         End With

@@ -68,7 +68,7 @@ Public Structure Tool_I
 
         'Barwert des Energiekosteneinsparung
         'Barwert Energiekosteneinsparung
-        barwert_Energiekosteneinsparung = PV((getRealZinsBeiRealenEnergiepreissteigerungen), _
+        barwert_Energiekosteneinsparung = PV(getRealZinsBeiRealenEnergiepreissteigerungen, _
                                             getBetrachtungszeitraum(), _
                                             -energieEinsparung_pro_Jahr * _
                                             getEnergiepreisHeute)

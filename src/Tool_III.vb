@@ -46,12 +46,11 @@ Public Structure Tool_III
         realZins_mit_Teuerung_Mieten = (1.0 + kalkulationsZins) / (1.0 + getTeuerungMietenReal()) - 1.0
         ' The payment is negated so that PV returns a positive sum. Payments fall at the end of
         ' each of the restNtzngsDauer periods.
-        summe_Barwerte_Mieten = Microsoft.VisualBasic.PV(realZins_mit_Teuerung_Mieten, restNtzngsDauer, -mieteNachSan, 0.0, _
-        DueDate.EndOfPeriod)
-        summe_Barwerte_Verwaltung = Microsoft.VisualBasic.PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
-        -getVerwaltungskosten(), 0.0, DueDate.EndOfPeriod)
-        summe_Barwerte_Instandhaltung = Microsoft.VisualBasic.PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
-        -instKosten, 0.0, DueDate.EndOfPeriod)
+        summe_Barwerte_Mieten = PV(realZins_mit_Teuerung_Mieten, restNtzngsDauer, -mieteNachSan)
+        summe_Barwerte_Verwaltung = PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
+        -getVerwaltungskosten())
+        summe_Barwerte_Instandhaltung = PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
+        -instKosten)
         ' The present value times the nominal annuity factor turns the growing rent stream into
         ' one level average amount with the same present value.
         mittlere_Kaltmiete_pro_Monat_ohne_Leerstand = annuitaetsFaktor * summe_Barwerte_Mieten
@@ -91,12 +90,11 @@ Public Structure Tool_III
         annuitaetsFaktor = kalkulationsZins / (1.0 - 1.0 / (1.0 + kalkulationsZins) ^ restNtzngsDauer)
         realZins_mit_Teuerung_Instandhaltung_und_Verwaltung = (1.0 + kalkulationsZins) / (1.0 + getTeuerungInstUndVerwaltung()) - 1.0
         realZins_mit_Teuerung_Mieten = (1.0 + kalkulationsZins) / (1.0 + getTeuerungMietenReal()) - 1.0
-        summe_Barwerte_Mieten = Microsoft.VisualBasic.PV(realZins_mit_Teuerung_Mieten, restNtzngsDauer, -mieteNachSan, 0.0, _
-        DueDate.EndOfPeriod)
-        summe_Barwerte_Verwaltung = Microsoft.VisualBasic.PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
-        -getVerwaltungskosten(), 0.0, DueDate.EndOfPeriod)
-        summe_Barwerte_Instandhaltung = Microsoft.VisualBasic.PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
-        -instKosten, 0.0, DueDate.EndOfPeriod)
+        summe_Barwerte_Mieten = PV(realZins_mit_Teuerung_Mieten, restNtzngsDauer, -mieteNachSan)
+        summe_Barwerte_Verwaltung = PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
+        -getVerwaltungskosten())
+        summe_Barwerte_Instandhaltung = PV(realZins_mit_Teuerung_Instandhaltung_und_Verwaltung, restNtzngsDauer, _
+        -instKosten)
         mittlere_Kaltmiete_pro_Monat_ohne_Leerstand = annuitaetsFaktor * summe_Barwerte_Mieten
         mittlere_Kaltmiete_pro_Monat_mit_Leerstand = mittlere_Kaltmiete_pro_Monat_ohne_Leerstand * (1.0 - erwLeerstand)
         mittlere_Kaltmiete_inkl_Leerstand_pro_Jahr = mittlere_Kaltmiete_pro_Monat_mit_Leerstand * getWohnflaeche() * 12.0
@@ -143,9 +141,9 @@ Public Structure Tool_III
         Dim ubergabeValue As Double
         Select Case nummer
             Case 1
-                ubergabeValue = Math.Round(Math.Round(auswertung.getNPV_vor_Steuern(), 0), 0)
+                ubergabeValue = Math.Round(auswertung.getNPV_vor_Steuern(), 0)
             Case 2
-                ubergabeValue = Math.Round(Math.Round(auswertung.getNPV_nach_Steuern(), 0), 0)
+                ubergabeValue = Math.Round(auswertung.getNPV_nach_Steuern(), 0)
         End Select
         Return ubergabeValue
     End Function
