@@ -332,10 +332,10 @@ Public Structure Tool_II
 
     Public Overrides Function ToString() As String
         Return _
-            " - ZUSATZ - " & Chr(13) & _
-            " - Neue Miete pro q2 besth. Mietverhältnisse: " & (neue_Miete_pro_qm_Mietverhaeltnisse) & Chr(13) & _
-            " - Miete doppelte Energiekostenersparnis: " & (miete_doppelte_Energiekostenersparnis) & Chr(13) & _
-            " - Miete 11% Umlage m2: " & (miete_11_Umlage_m2) & Chr(13)
+            " - ZUSATZ - " & vbCr & _
+            " - Neue Miete pro q2 besth. Mietverhältnisse: " & neue_Miete_pro_qm_Mietverhaeltnisse & vbCr & _
+            " - Miete doppelte Energiekostenersparnis: " & miete_doppelte_Energiekostenersparnis & vbCr & _
+            " - Miete 11% Umlage m2: " & miete_11_Umlage_m2 & vbCr
 
     End Function
 
