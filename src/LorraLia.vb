@@ -157,19 +157,19 @@ Public Class LorraLia
     Private Sub chartControl()
         Dim i As Integer
         With Chart_Tool1_1
-            .ColumnCount = CShort(1)
+            .ColumnCount = 1
             .RowCount = 4
         End With
         With Chart_Tool1_2
-            .ColumnCount = CShort(1)
+            .ColumnCount = 1
             .RowCount = 4
         End With
         With Chart_Tool2_1
-            .ColumnCount = CShort(2)
+            .ColumnCount = 2
             .RowCount = 4
         End With
         With Chart_Tool3_1
-            .ColumnCount = CShort(2)
+            .ColumnCount = 2
             .RowCount = 4
         End With
 
@@ -189,7 +189,7 @@ Public Class LorraLia
         With Chart_Tool1_1
             .RowCount = getAnzahlVarianten()
             For i = 1 To getAnzahlVarianten()
-                .Column = CShort(1)
+                .Column = 1
                 .Row = i
                 .RowLabel = getVariante(i).getBezeichnung
                 Try
@@ -197,7 +197,7 @@ Public Class LorraLia
                     ' matching the labels in GB_AuswertungUpdaten.
                     .Data = CStr(getVariante(i).getTool_I().getAuswertungEinzelnd(1))
                 Catch
-                    .Data = CStr(0)
+                    .Data = "0"
                 End Try
             Next
             .Refresh()
@@ -205,13 +205,13 @@ Public Class LorraLia
         With Chart_Tool1_2
             .RowCount = getAnzahlVarianten()
             For i = 1 To getAnzahlVarianten()
-                .Column = CShort(1)
+                .Column = 1
                 .Row = i
                 .RowLabel = getVariante(i).getBezeichnung
                 Try
                     .Data = CStr(getVariante(i).getTool_I().getAuswertungEinzelnd(2))
                 Catch
-                    .Data = CStr(0)
+                    .Data = "0"
                 End Try
             Next
             .Refresh()
@@ -222,13 +222,13 @@ Public Class LorraLia
             ' only in the label, never in the chart.
             For spalte = 1 To 2
                 For i = 1 To getAnzahlVarianten()
-                    .Column = CShort(spalte)
+                    .Column = spalte
                     .Row = i
                     .RowLabel = getVariante(i).getBezeichnung
                     Try
                         .Data = CStr(getVariante(i).getTool_II().getAuswertungEinzelnd(spalte))
                     Catch
-                        .Data = CStr(0)
+                        .Data = "0"
                     End Try
                 Next
             Next
@@ -238,13 +238,13 @@ Public Class LorraLia
             .RowCount = getAnzahlVarianten()
             For spalte = 1 To 2
                 For i = 1 To getAnzahlVarianten()
-                    .Column = CShort(spalte)
+                    .Column = spalte
                     .Row = i
                     .RowLabel = getVariante(i).getBezeichnung
                     Try
                         .Data = CStr(getVariante(i).getTool_III().getAuswertungEinzelnd(spalte))
                     Catch
-                        .Data = CStr(0)
+                        .Data = "0"
                     End Try
                 Next
             Next

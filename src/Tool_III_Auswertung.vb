@@ -183,12 +183,12 @@ Public Class Tool_III_Auswertung
         Next i
     End Sub
 
-    Private Sub Buchwert_berechnen(ByVal nachtraegliche_Herstellungskosten As Object)
+    Private Sub Buchwert_berechnen(ByVal nachtraegliche_Herstellungskosten As Double)
 
         Dim i As Integer
         ' The book value in year 1 is the full cost, and it drops by afa each year after. Example:
         ' 100000 with afa 2000 gives 100000, 98000, 96000.
-        buchwert(0) = CDbl(nachtraegliche_Herstellungskosten)
+        buchwert(0) = nachtraegliche_Herstellungskosten
         For i = 1 To buchwert.GetUpperBound(0)
             buchwert(i) = buchwert(i - 1) - afa
         Next

@@ -43,9 +43,9 @@ Public Structure Tool_II_Steuer_Auswertung
         If gesKosten = sowiKosten Then 'Nur als Notlösung
             ' The negative sign books the investment as an outflow at time zero. It is added below
             ' without discounting. A living area of zero gives Infinity.
-            investitionProQm = (-gesKosten) / wohnFl
+            investitionProQm = -gesKosten / wohnFl
         Else
-            investitionProQm = (-(energBedMKostPrQm))
+            investitionProQm = -energBedMKostPrQm
         End If
 
 
@@ -74,9 +74,9 @@ Public Structure Tool_II_Steuer_Auswertung
         ' One year means the whole investment is written off in the first year.
         abschreibungsJahre = 1
         If gesKosten = sowiKosten Then
-            investitionProQm = (-gesKosten) / wohnFl
+            investitionProQm = -gesKosten / wohnFl
         Else
-            investitionProQm = (-(energBedMKostPrQm))
+            investitionProQm = -energBedMKostPrQm
         End If
 
         alteJahresmiete_berechnen(alteMietePrQm, teuerMietNom)
@@ -108,9 +108,9 @@ Public Structure Tool_II_Steuer_Auswertung
         ReDim mehrertragNachSteuern(betrZeitraum - 1)
         abschreibungsJahre = 1
         If gesKosten = sowiKosten Then
-            investitionProQm = (-gesKosten) / wohnFl
+            investitionProQm = -gesKosten / wohnFl
         Else
-            investitionProQm = (-(energBedMKostPrQm))
+            investitionProQm = -energBedMKostPrQm
         End If
 
         alteJahresmiete_berechnen(alteMietePrQm, teuerMietNom)
