@@ -1,9 +1,6 @@
 Option Explicit On 
-Imports VB = Microsoft.VisualBasic
 Imports System
 Imports System.ComponentModel
-Imports System.Data.SqlClient
-Imports System.Data.OleDb
 
 ''' <summary>
 ''' Main window. It holds the general data, up to four variants, their charts and the evaluation box
@@ -155,7 +152,6 @@ Public Class LorraLia
     ''' ChartsNeuZeichnen then overwrites the row count with the variant count.
     ''' </summary>
     Private Sub chartControl()
-        Dim i As Integer
         With Chart_Tool1_1
             .ColumnCount = 1
             .RowCount = 4
@@ -466,9 +462,9 @@ Public Class LorraLia
     End Function
 
 
-    Public Shared Function setAnzahlVarianten(ByVal anzahl As Integer)
+    Public Shared Sub setAnzahlVarianten(ByVal anzahl As Integer)
         myVarianten = anzahl
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Maps 1 to 4 onto the shared fields. A number above the count shows a message and returns
@@ -532,8 +528,6 @@ Public Class LorraLia
         ' hier wird alles geführt was zu machen ist, wenn sich einer der Werte verändert.
         'Es wird nur die ausgewählt Variante neu berechnet.
 
-        Dim variantenNummer As Integer 'Platzhalter für die jeweilige Variante
-        Dim bezeichnung As String 'Name der jeweiligen Variante
         Dim CBVariante As String 'Aktuallisierung der jeweilige ausgewählten variante
 
         CBVariante = Domain_Bezeichnungen.Text '"Aktualisierung des neuen Textes"
