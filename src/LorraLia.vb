@@ -22,7 +22,7 @@ Public Class LorraLia
     ''' Number of active variants. It is the upper bound for getVariante and for all loops and chart
     ''' rows.
     ''' </summary>
-    Public Shared myVarianten As Integer 'Variante um die Anzahl der Varianten aufzuzeichnen
+    Public Shared myAnzahlVarianten As Integer 'Variante um die Anzahl der Varianten aufzuzeichnen
     'Variabel für alle
     Public Shared variante1 As Variante
     Public Shared variante2 As Variante
@@ -51,7 +51,7 @@ Public Class LorraLia
 
 #Region "Standartverhalten der Controls"
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LorraLia_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Input and results stay hidden until a rating is created through Neu.
             GB_SanSpezDaten.Visible = False
@@ -458,12 +458,12 @@ Public Class LorraLia
 
 
     Public Shared Function getAnzahlVarianten() As Integer
-        Return myVarianten
+        Return myAnzahlVarianten
     End Function
 
 
     Public Shared Sub setAnzahlVarianten(ByVal anzahl As Integer)
-        myVarianten = anzahl
+        myAnzahlVarianten = anzahl
     End Sub
 
     ''' <summary>
@@ -517,7 +517,7 @@ Public Class LorraLia
 
 #End Region
 
-#Region "Berechnen einer neuen Aauswertung"
+#Region "Berechnen einer neuen Auswertung"
 
     ''' <summary>
     ''' Case expressions are tested in order, so with duplicate names only the first such variant is
@@ -735,7 +735,7 @@ Public Class LorraLia
 
 #End Region
 
-#Region "Tab im Zentrum des Bairschrims"
+#Region "Tab im Zentrum des Bildschirms"
 
     ''' <summary>
     ''' Tabs 0 and 1 are both Tool 1 views: cost per kWh and annuity profit.

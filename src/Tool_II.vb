@@ -201,24 +201,24 @@ Public Structure Tool_II
         miete_11_Umlage_m2 = ((getAlteMiete() * 12) + energBedMehrKPrQm * 0.11) / 12
 
         'Wurde Wuchergrenze überschritten ?
-        Dim x As Double
+        Dim miete As Double
         ' The smaller value wins, so 6.17 and 6.83 give 6.17 before the cap. On a tie both
         ' branches give the same number.
         If miete_doppelte_Energiekostenersparnis < miete_11_Umlage_m2 Then
 
-            x = miete_doppelte_Energiekostenersparnis
+            miete = miete_doppelte_Energiekostenersparnis
 
         Else
 
-            x = miete_11_Umlage_m2
+            miete = miete_11_Umlage_m2
 
         End If
 
         ' The cap applies only to this rent. The NV evaluation uses neueMieteproQmNV exactly as
         ' passed.
-        If x > getMieteWuchergrenzeM2() Then x = getMieteWuchergrenzeM2()
+        If miete > getMieteWuchergrenzeM2() Then miete = getMieteWuchergrenzeM2()
 
-        neue_Miete_pro_qm_Mietverhaeltnisse = x
+        neue_Miete_pro_qm_Mietverhaeltnisse = miete
 
         ' The three evaluations take the rent computed above, so they must come after it.
         vermieterOhneSteuer = New Tool_II_Steuer_Auswertung(getBetrachtungszeitraum)
@@ -280,20 +280,20 @@ Public Structure Tool_II
         miete_11_Umlage_m2 = ((getAlteMiete() * 12) + energBedMehrKPrQm * 0.11) / 12
 
         'Wurde Wuchergrenze überschritten ?
-        Dim x As Double
+        Dim miete As Double
         If miete_doppelte_Energiekostenersparnis < miete_11_Umlage_m2 Then
 
-            x = miete_doppelte_Energiekostenersparnis
+            miete = miete_doppelte_Energiekostenersparnis
 
         Else
 
-            x = miete_11_Umlage_m2
+            miete = miete_11_Umlage_m2
 
         End If
 
-        If x > getMieteWuchergrenzeM2() Then x = getMieteWuchergrenzeM2()
+        If miete > getMieteWuchergrenzeM2() Then miete = getMieteWuchergrenzeM2()
 
-        neue_Miete_pro_qm_Mietverhaeltnisse = x
+        neue_Miete_pro_qm_Mietverhaeltnisse = miete
 
         vermieterOhneSteuer.berechnung_Ohne_Steuern(getBetrachtungszeitraum, _
                                         gesKosten, _

@@ -14,7 +14,7 @@ Public Structure Variante
     Private restnutzungsDauer As Integer
     Private erwarteter_Leerstand, ek_Zins As Double
     Private nachtraegliche_Herstellungskosten, miete_nach_Sanierung As Double
-    Private energiebedingte_Mehrkosten, energiebedingte_Mehrkosten_pro2, gesamtKosten_pro_m2, energetischer_Status As Double
+    Private energiebedingte_Mehrkosten, energiebedingte_Mehrkosten_pro_m2, gesamtKosten_pro_m2, energetischer_Status As Double
     Private tool1 As Tool_I
     Private tool2 As Tool_II
     Private tool3 As Tool_III
@@ -42,7 +42,7 @@ Public Structure Variante
         ' would receive zeros.
         daten_Berechnen()
         tool1 = New Tool_I(energieEinsparung, energetischer_Status, energiebedingte_Mehrkosten)
-        tool2 = New Tool_II(gesamtKosten, sowiesoKosten, energieEinsparung, neue_Miete_pro_qm_Neuvermietung, energetischer_Status, energiebedingte_Mehrkosten_pro2)
+        tool2 = New Tool_II(gesamtKosten, sowiesoKosten, energieEinsparung, neue_Miete_pro_qm_Neuvermietung, energetischer_Status, energiebedingte_Mehrkosten_pro_m2)
         tool3 = New Tool_III(gesamtKosten, instandHaltungsKosten, restnutzungsDauer, erwarteter_Leerstand, miete_nach_Sanierung, nachtraegliche_Herstellungskosten, ek_Zins)
     End Sub
 
@@ -54,7 +54,7 @@ Public Structure Variante
         energiebedingte_Mehrkosten = (gesamtKosten - sowiesoKosten)
         ' Divides as Double, so a floor area of zero gives Infinity or NaN instead of an
         ' exception.
-        energiebedingte_Mehrkosten_pro2 = (gesamtKosten - sowiesoKosten) / getWohnflaeche()
+        energiebedingte_Mehrkosten_pro_m2 = (gesamtKosten - sowiesoKosten) / getWohnflaeche()
         gesamtKosten_pro_m2 = gesamtKosten / getWohnflaeche()
         ' The status is reference consumption minus savings divided by the conversion factor.
         ' Example: 200 - 30000 / 500 = 140.
@@ -85,14 +85,14 @@ Public Structure Variante
         daten_Berechnen()
         ' The tools are updated after daten_Berechnen, so they get the new derived values.
         tool1.daten_berechnen(energieEinsparung, energetischer_Status, energiebedingte_Mehrkosten)
-        tool2.daten_berechnen(gesamtKosten, sowiesoKosten, energieEinsparung, neue_Miete_pro_qm_Neuvermietung, energetischer_Status, energiebedingte_Mehrkosten_pro2)
+        tool2.daten_berechnen(gesamtKosten, sowiesoKosten, energieEinsparung, neue_Miete_pro_qm_Neuvermietung, energetischer_Status, energiebedingte_Mehrkosten_pro_m2)
         tool3.daten_berechnen(gesKosten, instandHaltungsKosten, restnutzungsDauer, erwarteter_Leerstand, miete_nach_Sanierung, nachtraegliche_Herstellungskosten, ek_Zins)
     End Sub
 
     Public Overrides Function ToString() As String
         ' Entries are separated by a carriage return only, with no line feed.
         Return (" - Bezeichnung: " & getBezeichnung() & vbCr & " - Energieeinsparung: " & energieEinsparung & vbCr & " - Gesamtkosten: " & gesamtKosten & vbCr & _
-               " - Sowiesokosten: " & sowiesoKosten & vbCr & " - Energiebedingte Mehrkosten pro qm: " & energiebedingte_Mehrkosten_pro2 & vbCr & _
+               " - Sowiesokosten: " & sowiesoKosten & vbCr & " - Energiebedingte Mehrkosten pro qm: " & energiebedingte_Mehrkosten_pro_m2 & vbCr & _
                " - Gesamtkosten pro qm: " & gesamtKosten_pro_m2 & vbCr & " - Energiebedingte Mehrkosten: " & energiebedingte_Mehrkosten & vbCr & _
                " - energetischer Status: " & energetischer_Status & vbCr & " - TOOL II - " & vbCr & _
                " - Neue Miete pro q2 Neuvermietung: " & neue_Miete_pro_qm_Neuvermietung & vbCr & " - TOOL III - " & vbCr & " - Instandhaltungskosten: " & _
@@ -115,7 +115,7 @@ Public Structure Variante
     End Function
 
     Public Function getEnergiebedingteMehrkostenProQm() As Double
-        Return energiebedingte_Mehrkosten_pro2
+        Return energiebedingte_Mehrkosten_pro_m2
     End Function
 
     Public Function getEnergieEinsparung() As Double
