@@ -186,7 +186,7 @@ Public Structure Tool_II_Steuer_Auswertung
     Sub steuern_berechnen(ByVal steuersatz As Double)
         steuern(0) = (mehrertragJaehlich(0) + abschreibungInvestition) * steuersatz
         For i As Integer = 1 To steuern.GetUpperBound(0)
-            steuern(i) = (mehrertragJaehlich(i) + 0) * steuersatz
+            steuern(i) = mehrertragJaehlich(i) * steuersatz
         Next
     End Sub
 
